@@ -1,0 +1,3 @@
+Public Class Acceso
+
+End Class

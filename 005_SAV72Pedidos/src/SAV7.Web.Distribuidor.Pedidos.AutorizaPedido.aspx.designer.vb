@@ -1,0 +1,7 @@
+Partial Public Class AutorizaPedido
+
+    '''<summary>
+    '''form1 control.
+    '''</summary>
+    Protected WithEvents form1 As Global.System.Web.UI.HtmlControls.HtmlForm
+End Class
