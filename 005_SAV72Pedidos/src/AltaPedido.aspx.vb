@@ -788,7 +788,7 @@ Partial Public Class AltaPedido
 
     Protected Sub cmdPdf_Click(ByVal sender As Object, ByVal e As System.Web.UI.ImageClickEventArgs) Handles cmdPdf.Click
         Dim xmlPed As String = ""
-        Dim xmlPedDoc As New Xml.XmlDocument
+        Dim xmlPedDoc As New System.Xml.XmlDocument
         Dim Dr As DataRow
         Dim dsPartidas As New DataSet
         Dim Data_Table As New DataTable
@@ -817,10 +817,10 @@ Partial Public Class AltaPedido
                 Dim Total As Double
                 Dim Iva As Double
                 Dim Ieps As Double
-                Dim Nodo As Xml.XmlElement
-                Dim NodoCabecera As Xml.XmlNode
-                Dim NodoConceptos As Xml.XmlNode
-                Dim NodoConcepto As Xml.XmlNode
+                Dim Nodo As System.Xml.XmlElement
+                Dim NodoCabecera As System.Xml.XmlNode
+                Dim NodoConceptos As System.Xml.XmlNode
+                Dim NodoConcepto As System.Xml.XmlNode
 
 
                 xmlPed = System.Web.Configuration.WebConfigurationManager.AppSettings("DirPdf").ToString & "Pedido" & NumPed & ".xml"

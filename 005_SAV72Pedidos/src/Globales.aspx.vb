@@ -181,7 +181,7 @@ Partial Public Class Globales
         Return ObjSAVSesion.GetSesionBySesionId(entSesion)
     End Function
 
-    Public Sub ListaTabla(ByVal ValorActual As String, ByRef cbCoboBox As DropDownList, ByVal Tabla As String, ByVal Campo As String, ByVal Filtro As String, ByVal Leyenda As String, ByVal Todos As Boolean)
+    Public Sub ListaTabla(ByVal ValorActual As String, ByRef cbCoboBox As DropDownList, ByVal Tabla As String, ByVal Campo As String, ByVal Filtro As String, ByVal Leyenda As String, Optional ByVal Todos As Boolean = False)
         Try
 
             Dim da As New SqlDataAdapter

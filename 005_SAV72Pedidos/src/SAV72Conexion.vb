@@ -116,6 +116,7 @@ Public Class SAV72Conexion
                 str = value.ToString
                 str = ConnectionString.Replace("SERVER", str)
                 str = str.Replace("BASE71", Base)
+                str = str.Replace(";Connection Reset=FALSE", "")
             Else
                 str = ""
             End If

@@ -1,0 +1,4 @@
+Partial Public Class WCFooter
+    Inherits System.Web.UI.UserControl
+
+End Class
