@@ -76,7 +76,7 @@ CREATE TABLE SAVPedC (
   CancelacionCapturo varchar(20),
   CancelacionMotivo varchar(30),
   Ieps money NOT NULL DEFAULT 0,
-  CreditoDisponible bit NOT NULL DEFAULT 0,
+  CreditoDisponible bit DEFAULT 0,
   Revisado bit NOT NULL DEFAULT 0,
   Solicitado bit NOT NULL DEFAULT 0,
   Seleccionado bit NOT NULL DEFAULT 0,

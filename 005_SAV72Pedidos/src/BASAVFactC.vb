@@ -45,7 +45,7 @@ Public Class BASAVFactC
             .AddWithValue("@Vendedor", Vendedor & "%")
             .AddWithValue("@Serie", Serie & "")
         End With
-        da.SelectCommand.CommandText = "Select " & Campos & " From SAVFactC" & objGlobales.IfStr(Where1 > "", " Where " & Where1.Remove(0, 4), "")
+        da.SelectCommand.CommandText = "Select " & Campos & " From SAVFactC" & If(Where1 > "", " Where " & Where1.Remove(0, 4), "")
         Data_Set = New DataSet
         da.Fill(Data_Set)
         Return Data_Set
