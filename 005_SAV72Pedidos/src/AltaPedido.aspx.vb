@@ -107,12 +107,12 @@ Partial Public Class AltaPedido
                         End If
                     ElseIf Accion = "Detalle" Then
                         If SAVPedidoCDT.Rows.Count > 0 Then
-                            CargaPedidoDetalle(SAVPedidoCDT)
                             CargaPedidoPartidas(NumPed)
                         Else
                             ValidaSesion = 3
                         End If
                     End If
+                    If ValidaSesion = 3 Then Exit Try
 
                     NA = 1
                     If (Not SAVPedidoCDT.Rows(0).Item("Autorizado") And (ObjGlobales.ValidaNivel(SesionId, NA) = True)) Then

@@ -80,7 +80,7 @@ Public Class BASAVPedC
             If ClienteDesde > "" And ClienteHasta > "" Then Where1 = Where1 & " And Cliente >= '" & ClienteDesde.Replace("'", "''") & "'"
             If ClienteHasta > "" Then Where1 = Where1 & " And Cliente <= '" & ClienteHasta.Replace("'", "''") & "'"
 
-            If Empresa > "" Then Where1 = Where1 & " And ClienteNombre = '" & Empresa.Replace("'", "''") & "'"
+            If Empresa > "" Then Where1 = Where1 & " And ClienteNombre Like '" & Empresa.Replace("'", "''") & "%'"
 
             If Estatus.ToUpper <> "TODOS" And Estatus > "" Then Where1 = Where1 & " And Estatus = '" & Estatus.Replace("'", "''") & "'"
             If Estatus2 > "" Then Where1 = Where1 & " And " & Estatus2

@@ -86,7 +86,7 @@ Partial Class SeleccProducto
                 'Se requiere el nivel  restringido
                 Session.Item("PageErrorMessage") = "Nivel de Acceso '" & NA & "' Restringido."
                 Session.Item("PageErrorRedirect") = "../Login.aspx"
-                Response.Redirect("PageError/page_error.aspx")
+                Response.Redirect("../../PageError/page_error.aspx")
             Case 1
                 Response.Redirect("../../Login.aspx?expired=yes")
         End Select
