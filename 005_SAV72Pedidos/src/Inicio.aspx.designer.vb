@@ -5,8 +5,6 @@ Partial Public Class Inicio
 
     Protected WithEvents form1 As Global.System.Web.UI.HtmlControls.HtmlForm
 
-    Protected WithEvents WCHeader1 As WCHeader
-
     Protected WithEvents lnkListadoPedidos As Global.System.Web.UI.WebControls.HyperLink
 
     Protected WithEvents lnkAltaPedido As Global.System.Web.UI.WebControls.HyperLink

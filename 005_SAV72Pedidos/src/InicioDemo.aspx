@@ -1,4 +1,4 @@
-<%@ Page AutoEventWireup="false" Inherits="SAV72Pedidos.InicioDemo" %>
+<%@ Page AutoEventWireup="false" Inherits="SAV72Pedidos.Inicio" %>
 <%@ Register TagPrefix="uc1" TagName="WCHeaderDemo" Src="~/WCHeaderDemo.ascx" %>
 <%@ Register TagPrefix="uc1" TagName="WCFooter" Src="~/WCFooter.ascx" %>
 <!DOCTYPE html>

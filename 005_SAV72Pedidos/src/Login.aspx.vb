@@ -39,9 +39,7 @@ Partial Public Class Login
             ObjUsuario.ActualizaNumeroAcceso(EntUsuario)
 
             With EntSesion
-                Do
-                    .SesionId = ObjGlobales.GeneratedASessionId()
-                Loop While ObjSesion.GetSesionBySesionId(EntSesion).SesionId = .SesionId
+                .SesionId = ObjGlobales.GeneratedASessionId()
                 .SesionNum = ObjSesion.GetLastSessionNum() + 1
                 .Inicio = DateTime.Now
                 .UltimoAcceso = DateTime.Now
