@@ -12,11 +12,7 @@ Public Class GeneraPdf
         Dim Inicio As New ProcessStartInfo("fop")
         Inicio.Arguments = "-xml """ & xml & """ -xsl """ & xsl & """ -pdf """ & pdf & """"
         Inicio.UseShellExecute = False
-        Inicio.RedirectStandardOutput = True
-        Inicio.RedirectStandardError = True
         Using Proceso As Process = Process.Start(Inicio)
-            Proceso.StandardOutput.ReadToEndAsync()
-            Proceso.StandardError.ReadToEnd()
             Proceso.WaitForExit()
             Return Proceso.ExitCode = 0 And File.Exists(pdf)
         End Using
