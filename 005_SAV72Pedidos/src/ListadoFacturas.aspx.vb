@@ -14,7 +14,6 @@ Partial Public Class ListadoFacturas
     Dim SeleccTipo As String = ""
     Dim NA As Integer = 201
     Dim ValidaSesion As Integer = 0
-    Dim BusquedaOn As String = ""
     Dim FiltroCliente As String = ""
     Dim Vendedor As String = ""
 
@@ -25,8 +24,6 @@ Partial Public Class ListadoFacturas
 
         SeleccTipo = Request.Params("Tipo")
         Session("Tipo") = SeleccTipo
-
-        BusquedaOn = CStr(Session("BusquedaOn"))
 
         Try
             ValidaSesion = ObjGlobales.ValidaSesion(SesionId, NA, "Facturas", "ListadoFacturas")
@@ -42,20 +39,6 @@ Partial Public Class ListadoFacturas
                 End If
 
                 If Not IsPostBack Then
-                    ' Al volver del detalle se repite la ultima busqueda.
-                    If BusquedaOn = "On" And TypeOf Session("FiltroFacturas") Is String() Then
-                        Dim Filtros() As String = CType(Session("FiltroFacturas"), String())
-                        txtFacturaDesde.Text = Filtros(0)
-                        txtFacturaHasta.Text = Filtros(1)
-                        txtSerie.Text = Filtros(2)
-                        txtClienteDesde.Text = Filtros(3)
-                        txtClienteHasta.Text = Filtros(4)
-                        txtEmpresa.Text = Filtros(5)
-                        txtFechaDesde.Text = Filtros(6)
-                        txtFechaHasta.Text = Filtros(7)
-                        cboEstatus.SelectedValue = Filtros(8)
-                    End If
-
                     BindTheData()
                 End If
             End If
@@ -126,16 +109,11 @@ Partial Public Class ListadoFacturas
 
     Protected Sub btnBuscar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBuscar.Click
 
-        Session("BusquedaOn") = "On"
-        Session("FiltroFacturas") = New String() {txtFacturaDesde.Text, txtFacturaHasta.Text, txtSerie.Text, txtClienteDesde.Text, txtClienteHasta.Text, _
-                                                  txtEmpresa.Text, txtFechaDesde.Text, txtFechaHasta.Text, cboEstatus.SelectedValue}
-
         Try
             BindTheData()
         Catch ex As Exception
             Session("PageErrorMessage") = ex.Message
             Session("PageErrorRedirect") = "../Product/Operacion/ListadoFacturas.aspx?Sid=" & SesionId & "&Tipo=" & SeleccTipo
-            Session("BusquedaOn") = ""
 
             If ObjGlobales.ObtieneConstantes("Sistema") = "DEMO" Then
                 Response.Redirect("../../PageError/page_error_demo.aspx")
