@@ -1,5 +1,5 @@
 <%@ Page AutoEventWireup="false" Inherits="SAV72Pedidos.Inicio" %>
-<%@ Register TagPrefix="uc1" TagName="WCHeaderDemo" Src="~/WCHeaderDemo.ascx" %>
+<%@ Register TagPrefix="uc1" TagName="WCHeader" Src="~/WCHeader.ascx" %>
 <%@ Register TagPrefix="uc1" TagName="WCFooter" Src="~/WCFooter.ascx" %>
 <!DOCTYPE html>
 <html>
@@ -9,7 +9,7 @@
 </head>
 <body>
     <form id="form1" runat="server">
-    <uc1:WCHeaderDemo ID="WCHeaderDemo1" runat="server" />
+    <uc1:WCHeader ID="WCHeader1" runat="server" />
     <div class="contenido">
         <h2>Pedidos y Facturas</h2>
         <ul class="menu">

@@ -21,7 +21,7 @@
               <fo:table-row>
                 <fo:table-cell><fo:block>Producto</fo:block></fo:table-cell>
                 <fo:table-cell><fo:block text-align="right">Cantidad</fo:block></fo:table-cell>
-                <fo:table-cell><fo:block>Nombre</fo:block></fo:table-cell>
+                <fo:table-cell padding-left="10pt"><fo:block>Nombre</fo:block></fo:table-cell>
                 <fo:table-cell><fo:block text-align="right">Precio</fo:block></fo:table-cell>
                 <fo:table-cell><fo:block text-align="right">Total</fo:block></fo:table-cell>
               </fo:table-row>
@@ -34,7 +34,7 @@
                 <fo:table-row>
                   <fo:table-cell><fo:block><xsl:value-of select="@Producto"/></fo:block></fo:table-cell>
                   <fo:table-cell><fo:block text-align="right"><xsl:value-of select="@Cantidad"/></fo:block></fo:table-cell>
-                  <fo:table-cell><fo:block><xsl:value-of select="@Nombre"/></fo:block></fo:table-cell>
+                  <fo:table-cell padding-left="10pt"><fo:block><xsl:value-of select="@Nombre"/></fo:block></fo:table-cell>
                   <fo:table-cell><fo:block text-align="right"><xsl:value-of select="@Precio"/></fo:block></fo:table-cell>
                   <fo:table-cell><fo:block text-align="right"><xsl:value-of select="@Total"/></fo:block></fo:table-cell>
                 </fo:table-row>
