@@ -132,18 +132,10 @@ Public Class PedidosSitioTests
         Assert.Matches(">P002</a></td><td>[^<]*</td><td>[^<]*</td><td>[^<]*</td><td>\$82\.00</td>", Nav.Html)
         Assert.Matches(">P001</a></td><td>[^<]*</td><td>[^<]*</td><td>[^<]*</td><td>\$0\.13</td>", Nav.Html)
         Nav.Postback(EventTarget:="gvApp", EventArgument:="Sort$Nombre")
-        Assert.Equal("P004,P003,P005,P002,P001", String.Join(",", Codigos(Nav.Html)))
+        Assert.Equal("P004,P003,P005,P002,P001", String.Join(",", Claves(Nav.Html, "P")))
         Nav.Postback("BtnBuscar", Campos("txtNombre", "TAL"))
-        Assert.Equal("P002", String.Join(",", Codigos(Nav.Html)))
+        Assert.Equal("P002", String.Join(",", Claves(Nav.Html, "P")))
     End Sub
-
-    Private Shared Function Codigos(ByVal Html As String) As List(Of String)
-        Dim L As New List(Of String)
-        For Each M As Match In Regex.Matches(Html, ">(P\d{3})</a>")
-            L.Add(M.Groups(1).Value)
-        Next
-        Return L
-    End Function
 
     <Fact>
     Public Sub SeleccProductoSinNivelVaAPageError()
@@ -158,22 +150,23 @@ Public Class PedidosSitioTests
     Public Sub ClientesSegunElUsuarioYSuSeleccion()
         Dim Nav As Navegador = Sitio.Ingresa("admin", "admin123")
         Nav.Abre(Pedidos & "SeleccCliente.aspx?Sid=" & Nav.Sid)
-        Assert.Equal("C001,C002,C003", String.Join(",", Claves(Nav.Html)))
+        Assert.Equal("C001,C002,C003", String.Join(",", Claves(Nav.Html, "C")))
         Nav.Postback("BtnBuscar", Campos("txtEmpresa", "FERR"))
-        Assert.Equal("C002", String.Join(",", Claves(Nav.Html)))
+        Assert.Equal("C002", String.Join(",", Claves(Nav.Html, "C")))
         Assert.Contains("select('C002','FERRETERIA EL CLAVO SA DE CV','FCL020202CD2','SALTILLO','COAHUILA','PRV-0002','','15','", Nav.Html)
         Assert.Contains("','MAYOREO','VEND02','ESTAFETA','CREDITO','1');", Nav.Html)
         Dim Vendedor As Navegador = Sitio.Ingresa("vendedor1", "vend123")
         Vendedor.Abre(Pedidos & "SeleccCliente.aspx?Sid=" & Vendedor.Sid)
-        Assert.Equal("C001,C003", String.Join(",", Claves(Vendedor.Html)))
+        Assert.Equal("C001,C003", String.Join(",", Claves(Vendedor.Html, "C")))
         Dim Cliente As Navegador = Sitio.Ingresa("cliente1", "cliente123")
         Cliente.Abre(Pedidos & "SeleccCliente.aspx?Sid=" & Cliente.Sid)
-        Assert.Equal("C001", String.Join(",", Claves(Cliente.Html)))
+        Assert.Equal("C001", String.Join(",", Claves(Cliente.Html, "C")))
     End Sub
 
-    Private Shared Function Claves(ByVal Html As String) As List(Of String)
+    ''' <summary>The keys (Letra and three digits) that the grid links, in the order shown.</summary>
+    Private Shared Function Claves(ByVal Html As String, ByVal Letra As String) As List(Of String)
         Dim L As New List(Of String)
-        For Each M As Match In Regex.Matches(Html, ">(C\d{3})</a>")
+        For Each M As Match In Regex.Matches(Html, ">(" & Letra & "\d{3})</a>")
             L.Add(M.Groups(1).Value)
         Next
         Return L
