@@ -499,14 +499,14 @@ Partial Public Class AltaPedido
                 Data_Row("Paridad") = .txtParidad.Text
                 Data_Row("Plazo") = Int32.Parse(ObjGlobales.IfStr((.txtPlazo.Text = ""), "0", .txtPlazo.Text))
                 Data_Row("Recibe") = .txtRecibe.Text
-                Data_Row("RecogerFecha") = ObjGlobales.DateToVariant(.txtFecha.Text)
+                Data_Row("RecogerFecha") = ObjGlobales.DateToVariant(.txtRecogerFecha.Text)
                 Data_Row("RecogerHora") = .txtRecogerHora.Text
                 Data_Row("Referencia") = .txtReferencia.Text
                 Data_Row("ReferenciaEspecial") = .txtReferenciaEspecial.Text
                 Data_Row("Requisicion") = .txtRequisicion.Text
                 ObjGlobales.Grabalog(.txtRFC.Text, "")
                 Data_Row("RFC") = .txtRFC.Text
-                Data_Row("ServicioFecha") = ObjGlobales.DateToVariant(.txtFecha.Text)
+                Data_Row("ServicioFecha") = ObjGlobales.DateToVariant(.txtServicioFecha.Text)
                 Data_Row("TiempoEntrega") = .txtTiempoEntrega.Text
                 Data_Row("TipoFactura") = .cboTipoFactura.SelectedValue
                 Data_Row("TipoPedido") = .cboTipoPedido.SelectedValue
@@ -547,7 +547,7 @@ Partial Public Class AltaPedido
             Return Data_Row
         Catch ex As Exception
             ObjGlobales.Grabalog("Error al Asignar los Datos." & ex.Message, "")
-            Return Data_Row
+            Throw
         End Try
     End Function
 
@@ -684,6 +684,7 @@ Partial Public Class AltaPedido
         NA = 221
 
         Try
+            ValidaSesion = ObjGlobales.ValidaSesion(SesionId, NA, "Pedidos", "AltaPedido")
             If ValidaSesion = 0 Then
                 ObjSAVPedC.BorrarRegistro(NumPed)
             End If
@@ -741,6 +742,7 @@ Partial Public Class AltaPedido
         NA = 221
 
         Try
+            ValidaSesion = ObjGlobales.ValidaSesion(SesionId, NA, "Pedidos", "AltaPedido")
             If ValidaSesion = 0 Then
                 If CreditoDisponible Then
                     ScriptManager.RegisterStartupScript(Page, Page.GetType, "key", "<script>if(confirm('¿Desea Autorizar el Pedido?')==true){ procesoconfirmado(); }else{ }</script>", False)
@@ -875,7 +877,7 @@ Partial Public Class AltaPedido
                 NodoCabecera.Attributes.GetNamedItem("Paridad").InnerText = txtParidad.Text
                 NodoCabecera.Attributes.GetNamedItem("Moneda").InnerText = cboMoneda.Text
                 NodoCabecera.Attributes.GetNamedItem("TipoPedido").InnerText = cboTipoPedido.Text
-                NodoCabecera.Attributes.GetNamedItem("OrdCompra").InnerText = cboTipoPedido.Text
+                NodoCabecera.Attributes.GetNamedItem("OrdCompra").InnerText = txtOrdCompra.Text
                 NodoCabecera.Attributes.GetNamedItem("Requisicion").InnerText = txtRequisicion.Text
                 NodoCabecera.Attributes.GetNamedItem("TipoFactura").InnerText = cboTipoFactura.Text
                 NodoCabecera.Attributes.GetNamedItem("ListaPrecios").InnerText = cboListaPrecios.Text
@@ -936,6 +938,7 @@ Partial Public Class AltaPedido
 
                 Catch ex As Exception
                     ObjGlobales.Grabalog("Error al cargar las Partidas del Pedido: " & NumPed & "." & ex.Message, "")
+                    Throw
                 End Try
 
                 Nodo.AppendChild(NodoCabecera)

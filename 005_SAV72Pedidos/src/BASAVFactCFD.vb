@@ -11,7 +11,7 @@ Public Class BASAVFactCFD
         Try
             Dim clsSAVGen As New SAV72Conexion
             ' IsNull gives the Xml column a string instead of DBNull when CFDXML is null.
-            sSQL = sSQL & " Select SerieCFD, FacturaCFD, IsNull(CFDXML,'''') As Xml, NombreCFD From SAVFactCFD "
+            sSQL = " Select SerieCFD, FacturaCFD, IsNull(CFDXML,'') As Xml, NombreCFD From SAVFactCFD " : Where1 = ""
 
             ' Nothing compares as empty in VB, so a null or blank Serie adds no filter.
             If Serie > "" Then ' si trajo algo

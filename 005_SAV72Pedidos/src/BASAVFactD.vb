@@ -10,7 +10,7 @@ Public Class BASAVFactD
     Public Function GetSAVFactD(ByVal Serie As String, ByVal Factura As String) As DataSet
         Try
             Dim clsSAVGen As New SAV72Conexion
-            sSQL = sSQL & " Select * From SAVFactD "
+            sSQL = " Select * From SAVFactD " : Where1 = ""
 
             If Serie > "" Then ' si trajo algo
                 ' Quotes are doubled so the value stays inside the SQL string literal.

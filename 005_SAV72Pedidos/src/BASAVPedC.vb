@@ -20,7 +20,7 @@ Public Class BASAVPedC
     Public Function GetSAVPedC(ByVal NumPedDesde As String, Optional ByVal NumPedHasta As String = "", Optional ByVal FechaDesde As String = "", Optional ByVal FechaHasta As String = "", Optional ByVal ClienteDesde As String = "", Optional ByVal ClienteHasta As String = "", Optional ByVal Empresa As String = "", Optional ByVal Estatus As String = "", Optional ByVal Autorizado As String = "", Optional ByVal Procesada As String = "", Optional ByVal Cerrado As String = "", Optional ByVal Estatus2 As String = "", Optional ByVal FiltroCliente As String = "", Optional ByVal Vendedor As String = "") As DataSet
         Try
             Dim con As New SAV72Conexion
-            sSQL = sSQL & " Select * From SAVPedC "
+            sSQL = " Select * From SAVPedC " : Where1 = ""
 
             If NumPedDesde > "" And NumPedHasta = "" Then Where1 = Where1 & " And NumPed = " & NumeroSql(NumPedDesde)
             If NumPedDesde > "" And NumPedHasta > "" Then Where1 = Where1 & " And NumPed >= " & NumeroSql(NumPedDesde)
@@ -66,7 +66,7 @@ Public Class BASAVPedC
     Public Function GetSAVPedCTotales(ByVal NumPedDesde As String, ByVal NumPedHasta As String, ByVal FechaDesde As String, ByVal FechaHasta As String, ByVal ClienteDesde As String, ByVal ClienteHasta As String, ByVal Empresa As String, ByVal Estatus As String, ByVal Autorizado As String, ByVal Procesada As String, ByVal Cerrado As String, ByVal Estatus2 As String, ByVal FiltroCliente As String, ByVal Vendedor As String) As DataSet
         Try
             Dim con As New SAV72Conexion
-            sSQL = sSQL & " Select Sum(SubTotal2) As SubTotal, Sum(IVA) As IVA, Sum(Total) As Total, Count(*) As NumRows From SAVPedC "
+            sSQL = " Select Sum(SubTotal2) As SubTotal, Sum(IVA) As IVA, Sum(Total) As Total, Count(*) As NumRows From SAVPedC " : Where1 = ""
 
             If NumPedDesde > "" And NumPedHasta = "" Then Where1 = Where1 & " And NumPed = " & NumeroSql(NumPedDesde)
             If NumPedDesde > "" And NumPedHasta > "" Then Where1 = Where1 & " And NumPed >= " & NumeroSql(NumPedDesde)
@@ -112,12 +112,13 @@ Public Class BASAVPedC
     ''' <param name="Data_Row">Row con la nueva Informacion a Actualizar</param>
     ''' <param name="NumPed">Número de Pedido que se actualizara</param>
     Public Function EditarRegistro(ByVal Data_Row As DataRow, ByVal NumPed As String) As Boolean
+        Dim cn As SqlConnection = Nothing
         Try
             Dim ConBaseWeb As Globales = objGlobales
             Dim objConexion As New SAV72Conexion
 
-            sSQL = sSQL & "Select * From SAVPedC Where NumPed = @NumPed Order by NumPed"
-            Dim cn As New SqlConnection(objConexion.LeeBaseDeDatos("server=SERVER;uid=USER;pwd=PASSWORD;database=BASE71;Connection Reset=FALSE", objGlobales.ObtieneConstantes("Sistem_Base")))
+            sSQL = "Select * From SAVPedC Where NumPed = @NumPed Order by NumPed"
+            cn = New SqlConnection(objConexion.LeeBaseDeDatos("server=SERVER;uid=USER;pwd=PASSWORD;database=BASE71;Connection Reset=FALSE", objGlobales.ObtieneConstantes("Sistem_Base")))
             Dim dataSqlFactura As New SqlCommandBuilder
             Data_Set = New DataSet
 
@@ -190,6 +191,8 @@ Public Class BASAVPedC
             Return True
         Catch myerror As Exception
             Throw New Exception("BASAVPedC::InsertaRegistro::" & myerror.Message)
+        Finally
+            If cn IsNot Nothing Then cn.Close()
         End Try
     End Function
 
@@ -309,6 +312,7 @@ Public Class BASAVPedC
             objConexion.Procc("Delete SAVPedC Where NumPed = '" & NumPed.Replace("'", "''") & "'")
             objConexion.Procc("Delete SAVPedD Where NumPed = '" & NumPed.Replace("'", "''") & "'")
             ConBaseWeb = Nothing
+            Return True
         Catch myerror As Exception
             Throw New Exception("BASAVPedC::BorraRegistro::" & myerror.Message)
         End Try
@@ -334,6 +338,7 @@ Public Class BASAVPedC
 
             If ds.Tables.Count > 0 Then objConexion.UpdateT(sSql)
             ConBaseWeb = Nothing
+            Return True
         Catch myerror As Exception
             Throw New Exception("BASAVPedC::ActualizaTotales::" & myerror.Message)
         End Try
@@ -346,7 +351,7 @@ Public Class BASAVPedC
     Public Function GetCreditoDisponible(ByVal NumPed As String) As Boolean
         Try
             Dim con As New SAV72Conexion
-            sSQL = sSQL & " Select * From SAVPedC "
+            sSQL = " Select * From SAVPedC " : Where1 = ""
 
             If NumPed > "" Then Where1 = Where1 & "And NumPed = '" & NumPed.Replace("'", "''") & "'"
             If Where1 > "" Then sSQL = sSQL & " Where " & Where1.Remove(0, 3)
@@ -386,7 +391,7 @@ Public Class BASAVPedC
     Public Function GetAutorizado(ByVal NumPed As String) As Boolean
         Try
             Dim con As New SAV72Conexion
-            sSQL = sSQL & " Select Autorizado From SAVPedC "
+            sSQL = " Select Autorizado From SAVPedC " : Where1 = ""
 
             If NumPed > "" Then Where1 = Where1 & "And NumPed = '" & NumPed.Replace("'", "''") & "'"
             If Where1 > "" Then sSQL = sSQL & " Where " & Where1.Remove(0, 3)

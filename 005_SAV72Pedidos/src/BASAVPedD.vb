@@ -26,7 +26,7 @@ Public Class BASAVPedD
         Try
             Dim SAV72 As New SAV72Conexion
 
-            sSQL &= " Select * From SAVPedD "
+            sSQL = " Select * From SAVPedD " : Where1 = ""
 
             If NumPed > "" Then
                 ' Single quotes are doubled so a quote stays inside the literal, e.g. O'Neil
@@ -121,6 +121,7 @@ Public Class BASAVPedD
 
                 ' Every line of the order with this Producto is removed, whatever its Talla.
                 SAV72.Procc("Delete SAVPedD Where NumPed = '" & Replace(NumPed, "'", "''") & "' And Producto = '" & Replace(Producto, "'", "''") & "'")
+                Return True
             End With
 
         Catch ex As Exception

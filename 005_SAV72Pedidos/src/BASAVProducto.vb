@@ -23,7 +23,7 @@ Public Class BASAVProducto
         Try
             Dim SAV72 As New SAV72Conexion
 
-            sSQL = sSQL & "Select * From SAVProducto "
+            sSQL = "Select * From SAVProducto " : Where1 = ""
 
             If Codigo > "" Then
                 Where1 = Where1 & "And Codigo like '" & Replace(Codigo, "'", "''") & "%'"
@@ -65,7 +65,7 @@ Public Class BASAVProducto
 
             Dim SAV72 As New SAV72Conexion
 
-            sSQL = sSQL & "Select Existencia From SAVProducto "
+            sSQL = "Select Existencia From SAVProducto " : Where1 = ""
 
             If Codigo > "" Then
                 Where1 = Where1 & "And Codigo = '" & Replace(Codigo, "'", "''") & "'"

@@ -54,7 +54,7 @@ Partial Public Class DetalleFactura
             Factura = Integer.Parse(ObjGlobales.GetToken(2, Clave, ","))
         End If
 
-        If Factura = 0 And Accion = "Alta" Then
+        If Not (Factura > 0 And Accion = "Detalle") Then
             NA = 202
         Else
             NA = 201
@@ -190,7 +190,7 @@ Partial Public Class DetalleFactura
                 txtArticulos.Text = Data_NewRow.Item("Articulos").ToString
                 txtCiudad.Text = Data_NewRow.Item("Ciudad").ToString
                 txtClienteNombre.Text = Data_NewRow.Item("Clientenombre").ToString
-                chkComisionable.Checked = Data_NewRow.Item("Comisionable").ToString
+                chkComisionable.Checked = .EsNulo(Data_NewRow.Item("Comisionable"), False)
                 txtDescuentoIncluido.Text = Data_NewRow.Item("DescuentoIncluido").ToString
                 txtEstatus.Text = Data_NewRow.Item("Estatus").ToString
                 txtEstado.Text = Data_NewRow.Item("Estado").ToString

@@ -156,9 +156,9 @@ Public Class FechaHora
     End Function
     Public Function ReduceDiasAFecha(ByVal Fecha As String, ByVal Dias As Integer) As String
         Dim ArrFecha As Array = Split(Fecha, "/")
-        ' Only the first field is reduced; the other two are copied unchanged, e.g. "15/03/2024"
-        ' with 5 gives "10/03/2024".
-        Return ArrFecha(0) - Dias & "/" & ArrFecha(1) & "/" & ArrFecha(2)
+        ' The fields are day, month and year; DateSerial carries a day below 1 into the months
+        ' before, e.g. "15/03/2024" with 5 gives "10/03/2024" and "03/03/2024" gives "27/02/2024".
+        Return DateSerial(ArrFecha(2), ArrFecha(1), ArrFecha(0) - Dias).ToString("dd'/'MM'/'yyyy")
     End Function
     Public Function ExtraeAgePeriodo(ByVal Periodo As String) As String
         Dim ArrFecha As Array = Split(Periodo, "-")
@@ -171,8 +171,8 @@ Public Class FechaHora
         Return Date.DaysInMonth(Age, Mes)
     End Function
     Public Function GetFechaActual() As Date
-        ' The built string is converted to Date under the current culture.
-        Return Month(Date.Now) & "/" & Day(Date.Now) & "/" & Year(Date.Now)
+        ' Built from its parts, so no culture reads day and month the other way round.
+        Return DateSerial(Year(Date.Now), Month(Date.Now), Day(Date.Now))
     End Function
     Public Function GetFechaActualDDMMAAAA() As Date
         Return Day(Date.Now) & "/" & Month(Date.Now) & "/" & Year(Date.Now)

@@ -51,7 +51,7 @@ Partial Public Class Globales
         Using Generador As New System.Security.Cryptography.RNGCryptoServiceProvider()
             Generador.GetBytes(Bytes)
         End Using
-        Return 10 + (BitConverter.ToUInt32(Bytes, 0) Mod 99989UI)
+        Return 10 + (BitConverter.ToUInt32(Bytes, 0) Mod 2147483637UI)
     End Function
 
     Public Function ValidaAcceso(ByVal entSIFSesion As BOSAVSesion, ByVal Nivel As Integer) As Boolean
@@ -113,7 +113,7 @@ Partial Public Class Globales
         Dim Arreglo() As String
         Dim ResultadoStr As String = ""
 
-        Arreglo = Split(Str, ",")
+        Arreglo = Split(Str, Del)
         If Num < 1 Then
             Return ResultadoStr
         End If
@@ -240,6 +240,7 @@ Partial Public Class Globales
             For Each Item In Valores
                 If Item <> "" Then
                     cbCoboBox.Items.Insert(i, New ListItem(Item))
+                    i = i + 1
                 End If
             Next Item
             If Leyenda <> "" And ValorActual = "" Then
@@ -266,10 +267,10 @@ Partial Public Class Globales
     End Function
     Public Function SiguienteFolio(ByVal NombreFolio As String) As Integer
         Dim Res As Integer = 0
+        Dim cnn As SqlConnection = Nothing
         Try
             Dim SqlStr As String
             Dim l_conex As SAV72Conexion
-            Dim cnn As SqlConnection
             Dim cnm As SqlCommand
             Dim dr As SqlDataReader
 
@@ -280,20 +281,21 @@ Partial Public Class Globales
             l_conex = New SAV72Conexion()
             cnn = New SqlConnection(l_conex.LeeBaseDeDatos(ConnectionString, ObtieneConstantes("Sistem_Base")))
             cnn.Open()
-            cnm = New SqlCommand("Select " + NombreFolio + " From SAVFolio", cnn)
+            ' One batch in one transaction: the folio is raised and read before another request can raise it.
+            cnm = New SqlCommand("Begin Tran; Update SAVFolio Set " + NombreFolio + " = " + NombreFolio + " + 1; Select " + NombreFolio + " From SAVFolio; Commit Tran", cnn)
             dr = cnm.ExecuteReader
             While dr.Read
-                Res = dr.GetInt32(0) + 1
+                Res = dr.GetInt32(0)
             End While
             dr.Close()
-
-            cnm = New SqlCommand("Update SAVFolio Set " + NombreFolio + " = " + Res.ToString(), cnn)
-            cnm.ExecuteNonQuery()
 
             cnn.Close()
             Return Res
         Catch ex As Exception
             Grabalog("Error al asignar Siguiente Folio." + ex.Message)
+            Throw New Exception("Error al asignar Siguiente Folio." + ex.Message)
+        Finally
+            If cnn IsNot Nothing Then cnn.Close()
         End Try
     End Function
 
@@ -365,6 +367,7 @@ Partial Public Class Globales
             Session("SesionId") = SesionId
             Session("Campos" & SesionId) = Campos
             Session("CamposRef" & SesionId) = CamposRef
+            Return True
         Catch ex As Exception
             Grabalog(ex.Message)
         End Try

@@ -57,7 +57,7 @@ Public Class SAV72Conexion
             m_objAdapter.SelectCommand.CommandTimeout = 0
 
             If lMaxRecord <> 0 Then
-                iRows = m_objAdapter.Fill(Data_Set, CInt(lStartRecord), CInt(lMaxRecord), TableName)
+                iRows = m_objAdapter.Fill(Data_Set, CInt(lStartRecord), CInt(lMaxRecord), Tabla)
             Else
                 'Llenamos el DataSet
                 m_objAdapter.Fill(Data_Set, Tabla)
@@ -122,7 +122,7 @@ Public Class SAV72Conexion
             End If
             Return str
         Catch exception1 As Exception
-            Return ""
+            Throw New Exception("SAV72Conexion::LeeBaseDeDatos::" & exception1.Message)
         End Try
     End Function
 
@@ -142,6 +142,8 @@ Public Class SAV72Conexion
 
             If Tabla.Trim.Length > 0 Then
                 m_strTableName = Tabla
+            ElseIf m_strTableName Is Nothing Then
+                m_strTableName = Data_Set.Tables(0).TableName
             End If
             'Validamos si se ha creado la conexion
             If IsNothing(m_objConnection) Then

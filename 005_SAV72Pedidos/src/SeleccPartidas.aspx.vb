@@ -252,7 +252,7 @@ Public Class SeleccPartidas
             Asignadatos = Data_Row
         Catch ex As Exception
             ObjGlobales.Grabalog("Error al Asignar los Datos." + ex.Message, "")
-            Asignadatos = Data_Row
+            Throw
         End Try
     End Function
 
@@ -278,6 +278,13 @@ Public Class SeleccPartidas
             End If
         Catch ex As Exception
             ObjGlobales.Grabalog("Error al Guardar el Registro." + ex.Message, "")
+            Session("PageErrorMessage") = ex.Message
+            Session("PageErrorRedirect") = "../Product/Pedidos/DetallePartidas.aspx?Sid=" + SesionId + "&NumPed=" + NumPed + "&Accion=Detalle&Tipo=" + SeleccTipo
+            If ObjGlobales.ObtieneConstantes("Sistema") = "DEMO" Then
+                Response.Redirect("../../PageError/page_error_demo.aspx")
+            Else
+                Response.Redirect("../../PageError/page_error.aspx")
+            End If
         End Try
         Session("BusquedaOn") = BusquedaOn
         Session("SesionId") = SesionId
@@ -316,6 +323,7 @@ Public Class SeleccPartidas
         Dim Precio As TextBox
         Dim PorcDesc As TextBox
         Dim IepsPorc As TextBox
+        Dim Linea As DataRow = Nothing
         Try
             SesionId = Request.Params("Sid")
             NumPed = Request.Params("NumPed")
@@ -338,10 +346,12 @@ Public Class SeleccPartidas
                     For Each Item In Repeater1.Items
                         Data_Set = ObjSAVPedD.GetSAVPedD(NumPed)
                         If Data_Set.Tables.Count > 0 Then
-                            Cliente = Data_Set.Tables(0).Rows(0)("Cliente")
-                            Costo = Data_Set.Tables(0).Rows(0)("Costo")
-                            CostoImp = Data_Set.Tables(0).Rows(0)("CostoImp")
-                            MaxOrden = Data_Set.Tables(0).Rows(0)("Orden")
+                            ' The stored line of this item: the product its Borrar button names
+                            Linea = Data_Set.Tables(0).Select("Producto = '" & CType(Item.FindControl("btnBorrar"), ImageButton).CommandArgument.Replace("'", "''") & "'")(0)
+                            Cliente = Linea("Cliente")
+                            Costo = Linea("Costo")
+                            CostoImp = Linea("CostoImp")
+                            MaxOrden = Linea("Orden")
                         End If
                         ProductoTxt = Item.FindControl("Producto")
                         Nombre = Item.FindControl("Nombre")
@@ -385,7 +395,13 @@ Public Class SeleccPartidas
                         Data_Row("Embarcado") = 0
                         Data_Row("PendienteEmb") = 0
                         ObjSAVPedD.BorrarRegistro(NumPed, ProductoTxt.Text)
-                        ObjSAVPedD.InsertarRegistro(Data_Row, NumPed)
+                        Try
+                            ObjSAVPedD.InsertarRegistro(Data_Row, NumPed)
+                        Catch exInserta As Exception
+                            ' The line was deleted above: it goes back as it was stored
+                            ObjSAVPedD.InsertarRegistro(Linea, NumPed)
+                            Throw
+                        End Try
                     Next
                     ObjSAVPedC.ActualizaTotales(NumPed)
                 ElseIf e.CommandName = "Cerrar" Then
@@ -394,8 +410,15 @@ Public Class SeleccPartidas
                 End If
             Else
             End If
-        Catch ex As Exception
+        Catch ex As Exception When Not TypeOf ex Is Threading.ThreadAbortException ' the Redirect of Cerrar
             ObjGlobales.Grabalog("Error al guardar las Partidas del Pedido. " + ex.Message, "")
+            Session("PageErrorMessage") = ex.Message
+            Session("PageErrorRedirect") = "../Product/Pedidos/DetallePartidas.aspx?Sid=" + SesionId + "&NumPed=" + NumPed + "&Accion=Detalle&Tipo=" + SeleccTipo
+            If ObjGlobales.ObtieneConstantes("Sistema") = "DEMO" Then
+                Response.Redirect("../../PageError/page_error_demo.aspx")
+            Else
+                Response.Redirect("../../PageError/page_error.aspx")
+            End If
         End Try
         Session("BusquedaOn") = BusquedaOn
         Session("SesionId") = SesionId

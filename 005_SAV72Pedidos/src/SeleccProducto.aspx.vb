@@ -74,6 +74,7 @@ Partial Class SeleccProducto
             End If
 
         Catch ex As Exception
+            MensajeError = ex.Message
             ObjGlobales.Grabalog(MensajeError, "")
             Session.Item("PageErrorMessage") = ex.Message
             Session.Item("PageErrorRedirect") = "../Login.aspx"
@@ -104,7 +105,7 @@ Partial Class SeleccProducto
                     Ordenamiento = "Nombre,Codigo,Modelo,Unidad"
                 Case "Modelo"
                     Ordenamiento = "Modelo,Codigo,Nombre,Unidad"
-                Case "Uniad"
+                Case "Unidad"
                     Ordenamiento = "Unidad,Codigo,Nombre,Modelo"
             End Select
 
@@ -113,8 +114,8 @@ Partial Class SeleccProducto
             ' An empty Ordenamiento gives an empty sort, which leaves the view unsorted.
             OrderBy = Ordenamiento.Replace(",", " " + DESC + ",")
 
-            ' Codigo, Nombre and Modelo are filled only by BtnBuscar_Click in the same request. On
-            ' a first load or a sort postback they are empty.
+            ' Codigo, Nombre and Modelo are filled by BtnBuscar_Click and by a sort postback from the
+            ' search boxes. On a first load they are empty.
             Data_Set = ObjSAVProducto.GetSAVProducto(Codigo, Nombre, Modelo)
 
             If Data_Set.Tables.Count > 0 Then
@@ -128,7 +129,6 @@ Partial Class SeleccProducto
                 gvApp.DataSource = Data_View
                 gvApp.DataBind()
 
-                ' After a sort Codigo is empty, so this clears the code box.
                 txtCodigo.Text = Codigo
 
             End If
@@ -278,8 +278,8 @@ Partial Class SeleccProducto
 
                     Try
                         ' A price in any other currency is divided by Paridad, so 175 at 17.5
-                        ' becomes 10.
-                        Precio /= Paridad
+                        ' becomes 10. Divided as Decimal, a Paridad of 0 throws and gives 0.
+                        Precio = CDec(Precio) / CDec(Paridad)
                     Catch Ex As Exception
                         Precio = 0
                     End Try
@@ -357,6 +357,9 @@ Partial Class SeleccProducto
 
         End If
 
+        Codigo = txtCodigo.Text
+        Nombre = txtNombre.Text
+        Modelo = txtModelo.Text
         BindTheData(e.SortExpression, ViewState("sortDirection").ToString())
 
     End Sub

@@ -151,6 +151,35 @@ Public Class PedidosLecturaTests
         Assert.False(Pedidos.GetCreditoDisponible("1002"))
         Dim Partidas As DataTable = New BRSAVPedD().GetSAVPedD("1002").Tables(0)
         Assert.Equal({"P002", "P004"}, Partidas.Rows.Cast(Of DataRow).Select(Function(r) r("Producto").ToString()).OrderBy(Function(p) p).ToArray())
+        Assert.Single(New SAV72Conexion().SQLSelect("Select * From SAVPedD Where NumPed = 1002", "SAVPedD", Nothing, 0, 1).Tables("SAVPedD").Rows)
+    End Sub
+
+    <Fact>
+    Public Sub UnaInstanciaDelDatoConsultaOtraVez()
+        Dim PedC As New BASAVPedC
+        Assert.Equal("1002", Numeros(PedC.GetSAVPedC("1002")))
+        Assert.Equal("1003", Numeros(PedC.GetSAVPedC("1003")))
+        Assert.Equal(2, CInt(PedC.GetSAVPedCTotales("1002", "1003", "", "", "", "", "", "", "", "", "", "", "", "").Tables(0).Rows(0)("NumRows")))
+        Assert.False(PedC.GetAutorizado("1003"))
+        Assert.True(PedC.GetAutorizado("1001"))
+        Assert.True(PedC.GetCreditoDisponible("1001"))
+        Assert.False(PedC.GetCreditoDisponible("1002"))
+        Assert.True(PedC.EditarRegistro(PedC.GetSAVPedC("1003").Tables(0).Rows(0), "1003"))
+
+        Dim PedD As New BASAVPedD
+        Assert.Equal(2, PedD.GetSAVPedD("1002").Tables(0).Rows.Count)
+        Assert.All(PedD.GetSAVPedD("1001").Tables(0).Rows.Cast(Of DataRow), Sub(r) Assert.Equal(1001, CInt(r("NumPed"))))
+        Dim Producto As New BASAVProducto
+        Assert.Single(Producto.GetSAVProducto("P002", "", "").Tables(0).Rows)
+        Assert.Equal(3, Producto.GetExistencia("P002"))
+        Assert.Equal(12, Producto.GetExistencia("P005"))
+        Assert.Single(Producto.GetSAVProducto("P005", "", "").Tables(0).Rows)
+        Dim FactD As New BASAVFactD
+        Assert.Equal(2, FactD.GetSAVFactD("A", "501").Tables(0).Rows.Count)
+        Assert.Equal(2, FactD.GetSAVFactD("A", "501").Tables(0).Rows.Count)
+        Dim FactCFD As New BASAVFactCFD
+        Assert.Single(FactCFD.GetSAVFactCFD("A", "501").Tables(0).Rows)
+        Assert.Single(FactCFD.GetSAVFactCFD("A", "501").Tables(0).Rows)
     End Sub
 End Class
 
@@ -209,6 +238,10 @@ Public Class CatalogosYFacturasTests
         Dim Folio As Integer = ObjGlobales.SiguienteFolio("FolioPedido")
         Assert.True(Folio > 1010)
         Assert.Equal(Folio + 1, ObjGlobales.SiguienteFolio("FolioPedido"))
+        Dim Folios As New Concurrent.ConcurrentBag(Of Integer)
+        Threading.Tasks.Parallel.For(0, 80, Sub(i) Folios.Add(ObjGlobales.SiguienteFolio("FolioPedido")))
+        Assert.Equal(80, Folios.Distinct().Count())
+        Assert.ThrowsAny(Of Exception)(Function() ObjGlobales.SiguienteFolio("NoEsFolio"))
         Assert.Equal("MARIA LOPEZ SALINAS", ObjGlobales.LookupTabla("SAVVendedor", "Nombre", "Vendedor = 'VEND02'"))
 
         Dim Lista As New DropDownList

@@ -81,6 +81,12 @@ Public Class FacturasSitioTests
 
         Nav.Postback("cmdCerrar")
         Assert.EndsWith("/Product/Operacion/ListadoFacturas.aspx", Nav.Url.AbsolutePath)
+
+        ' A new invoice: the new row has no Comisionable yet, and the fields after it are still filled
+        Nav.Abre("DetalleFactura.aspx?Sid=" & Nav.Sid & "&Accion=Alta&Tipo=1")
+        Assert.Contains("Alta de Factura", Nav.Html)
+        Assert.Contains("value=""ADMIN""", Regex.Match(Nav.Html, "<input[^>]*name=""txtCapturo""[^>]*>").Value)
+        Assert.Matches("value=""\d\d:\d\d""", Regex.Match(Nav.Html, "<input[^>]*name=""txtFechaAltaHora""[^>]*>").Value)
     End Sub
 
     <Fact>
@@ -101,8 +107,13 @@ Public Class FacturasSitioTests
         Dim Cliente As Navegador = Listado("cliente1", "cliente123")
         Assert.Equal("A 501", Facturas(Cliente.Html))
         Assert.Equal("1;$430.00;$68.80;$498.80", Totales(Cliente.Html))
-        Cliente.Abre("DetalleFactura.aspx?Sid=" & Cliente.Sid & "&Clave=B,777&Accion=Detalle&Tipo=1")
+        Dim Sid As String = Cliente.Sid
+        Cliente.Abre("DetalleFactura.aspx?Sid=" & Sid & "&Clave=B,777&Accion=Detalle&Tipo=1")
         Assert.Equal("/PageError/page_error.aspx", Cliente.Url.AbsolutePath)
+        ' Without an invoice and with an action other than Detalle the page makes a new one: level 202
+        Cliente.Abre("/Product/Operacion/DetalleFactura.aspx?Sid=" & Sid & "&Accion=Otra&Tipo=1")
+        Assert.Equal("/PageError/page_error.aspx", Cliente.Url.AbsolutePath)
+        Assert.Contains("202", Cliente.Html)
 
         Dim Operador As Navegador = Listado("vendedor1", "vend123")
         Assert.Equal("A 501", Facturas(Operador.Html))

@@ -1,4 +1,6 @@
+Imports System.Globalization
 Imports System.IO
+Imports System.Threading
 Imports Xunit
 
 Public Class FechaHoraTests
@@ -12,6 +14,13 @@ Public Class FechaHoraTests
         Assert.Equal("2024", ObjFecha.GetFechaMMDDAAAALargaOnlyYear("15/03/2024"))
         Assert.Equal("15-Dic-2024", ObjFecha.FormateaFechaTextBox("15/12/2024"))
         Assert.Equal("10/03/2024", ObjFecha.ReduceDiasAFecha("15/03/2024", 5))
+        Assert.Equal("27/02/2024", ObjFecha.ReduceDiasAFecha("03/03/2024", 5))
+    End Sub
+
+    <Fact>
+    Public Sub FechaActualEnLaCulturaDelSitio()
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("es-MX")
+        Assert.Equal(DateTime.Today, ObjFecha.GetFechaActual())
     End Sub
 
     <Fact>

@@ -1,3 +1,4 @@
+Imports System.Collections.Generic
 Imports System.Globalization
 Imports System.Threading
 Imports System.Web.UI.WebControls
@@ -69,9 +70,13 @@ Public Class GlobalesTests
 
     <Fact>
     Public Sub SesionIdEnSuRango()
+        Dim Ids As New List(Of Long)
         For i As Integer = 1 To 50
             Dim Sid As Long = ObjGlobales.GeneratedASessionId()
-            Assert.InRange(Sid, 10L, 99998L)
+            Assert.InRange(Sid, 10L, CLng(Integer.MaxValue))
+            Ids.Add(Sid)
         Next
+        ' Not a range that can be walked through: most ids lie far above the first hundred thousand.
+        Assert.True(Ids.Where(Function(Sid) Sid > 99998L).Count() > 40)
     End Sub
 End Class

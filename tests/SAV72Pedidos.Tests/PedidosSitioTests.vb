@@ -72,10 +72,17 @@ Public Class PedidosSitioTests
     Public Sub DetalleGuardaLosCambios()
         Dim Nav As Navegador = Sitio.Ingresa("admin", "admin123")
         Dim Pedido As String = NuevoPedido(Nav)
-        Nav.Postback("cmdGuardar", Campos("txtReferencia", "REF-CAMBIO", "txtObservaciones", "ENTREGAR EN LA MAÑANA"))
+        Nav.Postback("cmdGuardar", Campos("txtReferencia", "REF-CAMBIO", "txtObservaciones", "ENTREGAR EN LA MAÑANA",
+                                          "txtRecogerFecha", "20/12/2026", "txtServicioFecha", "21/12/2026"))
         Assert.Equal(Pedido, NumPed(Nav))
         Assert.Equal("REF-CAMBIO|ENTREGAR EN LA MAÑANA|ADMIN", Valor(Nav, "txtReferencia") & "|" & Valor(Nav, "txtObservaciones") & "|" & Valor(Nav, "txtCapturoCambio"))
         Assert.Equal("REF-CAMBIO|ADMIN", Encabezado(Pedido, "Referencia") & "|" & Encabezado(Pedido, "CapturoCambio"))
+        Assert.Equal(New DateTime(2026, 12, 20), Sitio.Escalar("Select RecogerFecha From SAVPedC Where NumPed = " & Pedido))
+        Assert.Equal(New DateTime(2026, 12, 21), Sitio.Escalar("Select ServicioFecha From SAVPedC Where NumPed = " & Pedido))
+        ' A field that does not convert stops the save: nothing of it is written
+        Nav.Postback("cmdGuardar", Campos("txtObservaciones", "NO SE GUARDA", "txtPlazo", "treinta"))
+        Assert.Equal("/PageError/page_error2.aspx", Nav.Url.AbsolutePath)
+        Assert.Equal("ENTREGAR EN LA MAÑANA", Encabezado(Pedido, "Observaciones"))
     End Sub
 
     <Fact>
@@ -104,14 +111,21 @@ Public Class PedidosSitioTests
     Public Sub GuardarCambiaUnaPartidaYBorrarLaQuita()
         Dim Nav As Navegador = Sitio.Ingresa("admin", "admin123")
         Dim Pedido As String = NuevoPedido(Nav)
-        Nav.Abre(Pedidos & "DetallePartidas.aspx?Sid=" & Nav.Sid & "&NumPed=" & Pedido & "&Accion=Detalle&Tipo=")
+        Dim Detalle As String = Pedidos & "DetallePartidas.aspx?Sid=" & Nav.Sid & "&NumPed=" & Pedido & "&Accion=Detalle&Tipo="
+        Nav.Abre(Detalle)
         AgregaPartida(Nav, "P001", "10", "2.50", "0")
         AgregaPartida(Nav, "P005", "1", "100", "0")
         Nav.Postback("btnGuardar", Campos("Repeater1$ctl01$Cantidad", "3"))
         Assert.Equal("3.00", Valor(Nav, "Repeater1$ctl01$Cantidad"))
         Assert.Equal(3D, CDec(Sitio.Escalar("Select Cantidad From SAVPedD Where NumPed = " & Pedido & " And Producto = 'P005'")))
+        Assert.Equal("1.5|90", CDec(Sitio.Escalar("Select Costo From SAVPedD Where NumPed = " & Pedido & " And Producto = 'P001'")).ToString("0.##") & "|" &
+                               CDec(Sitio.Escalar("Select Costo From SAVPedD Where NumPed = " & Pedido & " And Producto = 'P005'")).ToString("0.##"))
         ' 10 * 2.50 * 1.16 + 3 * 100 * 1.16
         Assert.Equal(377D, CDec(Encabezado(Pedido, "Total")))
+        Nav.Postback("btnGuardar", Campos("Repeater1$ctl00$Cantidad", "tres"))
+        Assert.Equal("/PageError/page_error.aspx", Nav.Url.AbsolutePath)
+        Assert.Equal(2, CInt(Sitio.Escalar("Select Count(*) From SAVPedD Where NumPed = " & Pedido)))
+        Nav.Abre(Detalle)
         Nav.Postback("Repeater1$ctl00$btnBorrar")
         Assert.Equal("P005", Valor(Nav, "Repeater1$ctl00$Producto"))
         Assert.Equal("P005", Convert.ToString(Sitio.Escalar("Select Min(Producto) From SAVPedD Where NumPed = " & Pedido)))
@@ -135,6 +149,11 @@ Public Class PedidosSitioTests
         Assert.Equal("P004,P003,P005,P002,P001", String.Join(",", Claves(Nav.Html, "P")))
         Nav.Postback("BtnBuscar", Campos("txtNombre", "TAL"))
         Assert.Equal("P002", String.Join(",", Claves(Nav.Html, "P")))
+        Nav.Postback(EventTarget:="gvApp", EventArgument:="Sort$Codigo")
+        Assert.Equal("P002", String.Join(",", Claves(Nav.Html, "P")))
+        ' No order header (no Paridad): a peso price for another currency can't be converted and shows 0
+        Nav.Abre(Pedidos & "SeleccProducto.aspx?Sid=" & Nav.Sid & "&Ped=9999")
+        Assert.Matches(">P001</a></td><td>[^<]*</td><td>[^<]*</td><td>[^<]*</td><td>\$0\.00</td>", Nav.Html)
     End Sub
 
     <Fact>
@@ -205,6 +224,13 @@ Public Class PedidosSitioTests
         Vendedor.Abre(Pedidos & "AltaPedido.aspx?Sid=" & Vendedor.Sid & "&NumPed=1003&Accion=Detalle&Tipo=")
         Assert.Contains("cmdGuardar", Vendedor.Html)
         Assert.DoesNotContain("cmdAutorizar", Vendedor.Html)
+        ' level 1 without 221 sees the button, but authorizing changes the order: 221
+        Dim SinEdicion As Navegador = Sitio.Ingresa("admin", "admin123")
+        Sitio.Escalar("Update SAVSesion Set NivelAcceso = '" & New String("1"c, 220) & "0' Where SesionId = " & SinEdicion.Sid)
+        SinEdicion.Abre(Pedidos & "AltaPedido.aspx?Sid=" & SinEdicion.Sid & "&NumPed=1003&Accion=Detalle&Tipo=")
+        SinEdicion.Postback("cmdAutorizar")
+        Assert.Equal("/PageError/page_error.aspx", SinEdicion.Url.AbsolutePath)
+        Assert.Contains("Nivel de Acceso &#39;221&#39; Restringido.", SinEdicion.Html.Replace("'", "&#39;"))
     End Sub
 
     <Fact>
@@ -216,6 +242,7 @@ Public Class PedidosSitioTests
             Nav.Postback("cmdPdf")
             Assert.Contains("window.open('/cgi-bin/SAV7-2/DRADAZO/imgdbCFD/Pedido1001.pdf'", Nav.Html)
             Assert.Contains("NumPed=""1001"" Cliente=""C001""", File.ReadAllText(Path.Combine(Carpeta, "Pedido1001.xml")))
+            Assert.Contains("OrdCompra=""OC-1001""", File.ReadAllText(Path.Combine(Carpeta, "Pedido1001.xml")))
             Nav.Abre("/cgi-bin/SAV7-2/DRADAZO/imgdbCFD/Pedido1001.pdf")
             Assert.Equal(Net.HttpStatusCode.OK, Nav.Estado)
             Assert.StartsWith("%PDF", Nav.Html)
@@ -286,9 +313,18 @@ Public Class PedidosSitioTests
     <Fact>
     Public Sub SinNivelOSinSesionNoSeEntra()
         Dim Cliente As Navegador = Sitio.Ingresa("cliente1", "cliente123")
-        Cliente.Abre(Pedidos & "AltaPedido.aspx?Sid=" & Cliente.Sid & "&Accion=Alta&Tipo=CLIENTE")
+        Dim Sid As String = Cliente.Sid
+        Cliente.Abre(Pedidos & "AltaPedido.aspx?Sid=" & Sid & "&Accion=Alta&Tipo=CLIENTE")
         Assert.Equal("/PageError/page_error2.aspx", Cliente.Url.AbsolutePath)
         Assert.Contains("Nivel de Acceso 221 Restringido.", Cliente.Html)
+        ' An order of its customer that it may see but not delete
+        Dim Pedido As String = NuevoPedido(Sitio.Ingresa("admin", "admin123"))
+        Sitio.Escalar("Update SAVPedC Set Cliente = 'C001' Where NumPed = " & Pedido)
+        Cliente.Abre(Pedidos & "AltaPedido.aspx?Sid=" & Sid & "&NumPed=" & Pedido & "&Accion=Detalle&Tipo=CLIENTE")
+        Cliente.Postback("cmdBorrar")
+        Assert.Equal("/PageError/page_error.aspx", Cliente.Url.AbsolutePath)
+        Assert.Contains("Nivel de Acceso &#39;221&#39; Restringido.", Cliente.Html.Replace("'", "&#39;"))
+        Assert.Equal(1, CInt(Sitio.Escalar("Select Count(*) From SAVPedC Where NumPed = " & Pedido)))
         Dim Nav As Navegador = Sitio.Navegador()
         For Each Pagina As String In {"ListadoPedidos.aspx?Sid=7", "AltaPedido.aspx?Sid=7&NumPed=1001&Accion=Detalle", "DetallePartidas.aspx?Sid=7&NumPed=1001",
                                       "SeleccProducto.aspx?Sid=7&Ped=1001", "SeleccCliente.aspx?Sid=7"}
