@@ -3,18 +3,18 @@
 # and prints the URL of Login.aspx.  `start.sh stop` stops what the run folder's pid files name.
 # Environment (defaults):
 #   SAV72_HTTP_PORT (8072)  SAV72_RUN (/tmp/sav72: pids, logs, socket, nginx.conf)
-#   SAV72_DB (005_SAV72Pedidos/db/DBSAV71.sqlite, made from DBSAV71.sql when missing)
-#   MONO_REGISTRY_PATH (005_SAV72Pedidos/registry; its Server value gives the stand-in's port)
+#   SAV72_DB (SAV72Pedidos/db/DBSAV71.sqlite, made from DBSAV71.sql when missing)
+#   MONO_REGISTRY_PATH (SAV72Pedidos/registry; its Server value gives the stand-in's port)
 #   SAV72_DEMO=1 builds the DEMO site (DESARROLLO=True)
 #   SAV72_BUILD=0: the caller has built the site and holds /tmp/sav72-build.lock (the test fixture);
 #     only a missing stand-in is built, without taking the lock.
 set -euo pipefail
 ROOT=$(cd "$(dirname "$0")" && pwd)
-SITE=$ROOT/005_SAV72Pedidos/src
+SITE=$ROOT/SAV72Pedidos/src
 RUN=${SAV72_RUN:-/tmp/sav72}
 PORT=${SAV72_HTTP_PORT:-8072}
-DB=${SAV72_DB:-$ROOT/005_SAV72Pedidos/db/DBSAV71.sqlite}
-export MONO_REGISTRY_PATH=${MONO_REGISTRY_PATH:-$ROOT/005_SAV72Pedidos/registry}
+DB=${SAV72_DB:-$ROOT/SAV72Pedidos/db/DBSAV71.sqlite}
+export MONO_REGISTRY_PATH=${MONO_REGISTRY_PATH:-$ROOT/SAV72Pedidos/registry}
 export MONO_IOMAP=all
 STANDIN=$ROOT/stubs/SqlServer/bin/SqlServer.exe
 URL=http://127.0.0.1:$PORT/Login.aspx
@@ -64,7 +64,7 @@ mkdir -p "$SITE/App_Data" "$SITE/cgi-bin/SAV7-2/DRADAZO/imgdbCFD"
 VALUES=$MONO_REGISTRY_PATH/LocalMachine/software/odbc/odbc.ini/bdsav7-1/values.xml
 DBPORT=$(sed -n 's/.*,[[:space:]]*\([0-9][0-9]*\)[[:space:]]*<.*/\1/p' "$VALUES" | head -n 1)
 [ -n "$DBPORT" ] || falla "no port in the Server value of $VALUES"
-mono "$STANDIN" "$DBPORT" "$DB" "$ROOT/005_SAV72Pedidos/db/DBSAV71.sql" >"$RUN/sqlserver.log" 2>&1 </dev/null &
+mono "$STANDIN" "$DBPORT" "$DB" "$ROOT/SAV72Pedidos/db/DBSAV71.sql" >"$RUN/sqlserver.log" 2>&1 </dev/null &
 echo $! >"$RUN/sqlserver.pid"
 for _ in $(seq 300); do
   grep -q "listening on" "$RUN/sqlserver.log" && break
@@ -87,7 +87,7 @@ done
 
 # nginx from the template
 sed -e "s|@RUN@|$RUN|g" -e "s|@PORT@|$PORT|g" -e "s|@ROOT@|$SITE|g" -e "s|@USER@|$(id -un)|g" \
-  "$ROOT/005_SAV72Pedidos/nginx.conf.template" >"$RUN/nginx.conf"
+  "$ROOT/SAV72Pedidos/nginx.conf.template" >"$RUN/nginx.conf"
 nginx -p "$RUN" -e "$RUN/nginx-error.log" -c "$RUN/nginx.conf" >>"$RUN/nginx-error.log" 2>&1 </dev/null \
   || falla "nginx did not start" "$RUN/nginx-error.log"
 

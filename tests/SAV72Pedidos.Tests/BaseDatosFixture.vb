@@ -21,7 +21,7 @@ Public Class BaseDatosFixture
         Dim Server As String = Registry.LocalMachine.OpenSubKey("SOFTWARE\ODBC\ODBC.INI\BDSAV7-1").GetValue("Server").ToString()
         Dim Inicio As New ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}"" ""{3}""",
             Path.Combine(Raiz(), "stubs", "SqlServer", "bin", "SqlServer.exe"), Server.Split(","c)(1), Archivo,
-            Path.Combine(Raiz(), "005_SAV72Pedidos", "db", "DBSAV71.sql")))
+            Path.Combine(Raiz(), "SAV72Pedidos", "db", "DBSAV71.sql")))
         Inicio.UseShellExecute = False
         Inicio.RedirectStandardOutput = True
         Servidor = Process.Start(Inicio)
