@@ -74,7 +74,7 @@ Public Class TdsDateFunction
     End Function
 End Class
 
-' TDS data types used in results.
+' TDS data types used in results and read in parameters.
 Friend Module TdsType
     Public Const IntN As Byte = &H26
     Public Const BitN As Byte = &H68
@@ -281,9 +281,9 @@ Friend Class Database
                 c.BaseTable = Convert.ToString(schema.Rows(i)("BaseTableName"))
                 c.BaseColumn = Convert.ToString(schema.Rows(i)("BaseColumnName"))
             End If
-            Dim cols2 As Dictionary(Of String, ColumnInfo) = Nothing
+            Dim tableCols As Dictionary(Of String, ColumnInfo) = Nothing
             Dim ci As ColumnInfo = Nothing
-            If c.BaseTable <> "" AndAlso _tables.TryGetValue(c.BaseTable, cols2) AndAlso cols2.TryGetValue(c.BaseColumn, ci) Then
+            If c.BaseTable <> "" AndAlso _tables.TryGetValue(c.BaseTable, tableCols) AndAlso tableCols.TryGetValue(c.BaseColumn, ci) Then
                 For Each k In _tables.Keys
                     If String.Equals(k, c.BaseTable, StringComparison.OrdinalIgnoreCase) Then c.BaseTable = k
                 Next
@@ -412,7 +412,7 @@ Friend Class Database
                     If TypeOf v Is Byte() Then Return Encoding.UTF8.GetString(CType(v, Byte()))
                     Return Convert.ToString(v, inv)
             End Select
-        Catch ex As Exception
+        Catch
             Throw New Exception("Conversion failed when converting the value '" & Convert.ToString(v, inv) & "' of column '" & c.Name & "'.")
         End Try
     End Function

@@ -46,7 +46,6 @@ Friend Class SqlStatement
     Public DateParams As New HashSet(Of String) ' parameters compared with a datetime column
     Public SetOption As String = ""
     Public SetValue As String = ""
-    Public CreatedTable As String = ""
 End Class
 
 Friend Module TSql
@@ -213,8 +212,8 @@ Friend Module TSql
         Throw New Exception("Incorrect syntax: missing ')'.")
     End Function
 
-    ' Top-level comma positions between open and close parenthesis.
-    Private Function ArgStarts(t As List(Of Tok), open As Integer, close As Integer) As List(Of Integer)
+    ' Positions of the open parenthesis, each top-level comma and the close parenthesis.
+    Private Function ArgBounds(t As List(Of Tok), open As Integer, close As Integer) As List(Of Integer)
         Dim bounds As New List(Of Integer) From {open}
         Dim depth = 0
         For j = open + 1 To close - 1
@@ -376,7 +375,7 @@ Friend Module TSql
     ' Convert(type, expr [, style])
     Private Sub EmitConvert(c As Ctx, open As Integer, close As Integer, sb As StringBuilder)
         Dim t = c.T
-        Dim b = ArgStarts(t, open, close)
+        Dim b = ArgBounds(t, open, close)
         If b.Count < 3 Then Throw New Exception("The convert function requires 2 to 3 arguments.")
         Dim typeToks = SigTokens(t, b(0) + 1, b(1))
         Dim typeName = If(typeToks.Count > 0, typeToks(0).Value.ToLowerInvariant(), "")
@@ -454,7 +453,7 @@ Friend Module TSql
         Next
         If name Is Nothing Then Throw New Exception("Incorrect syntax near 'TABLE'.")
         Dim close = MatchParen(t, open)
-        Dim b = ArgStarts(t, open, close)
+        Dim b = ArgBounds(t, open, close)
         Dim defs As New List(Of String)
         For e = 0 To b.Count - 2
             Dim el = SigTokens(t, b(e) + 1, b(e + 1))
@@ -478,7 +477,6 @@ Friend Module TSql
             End If
         Next
         c.St.Sql = "CREATE TABLE [" & name & "] (" & String.Join(", ", defs) & ")"
-        c.St.CreatedTable = name
     End Sub
 
     ' Column/constraint tail without the T-SQL-only words (IDENTITY, COLLATE, CLUSTERED, ...).
@@ -506,9 +504,9 @@ Friend Module TSql
             keep.Add(New Tok(TokKind.Space, " ", " "))
             i += 1
         End While
-        Dim sub1 As New Ctx With {.T = keep, .St = c.St, .DateCols = Nothing, .Db = c.Db}
+        Dim tailCtx As New Ctx With {.T = keep, .St = c.St, .DateCols = Nothing, .Db = c.Db}
         Dim sb As New StringBuilder
-        Emit(sub1, 0, keep.Count, sb)
+        Emit(tailCtx, 0, keep.Count, sb)
         Return sb.ToString().Trim()
     End Function
 

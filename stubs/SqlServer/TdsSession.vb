@@ -415,22 +415,22 @@ Friend Class TdsSession
             Case &H3C, &H7A, &H3D, &H3A
                 Dim n = If(type = &H3C OrElse type = &H3D, 8, 4)
                 v = FixedValue(type, d, pos, n) : pos += n
-            Case &H26, &H68, &H6D, &H6E, &H6F, &H24
+            Case TdsType.IntN, TdsType.BitN, TdsType.FltN, &H6E, TdsType.DateTimeN, &H24
                 pos += 1    ' max length
                 Dim n = d(pos) : pos += 1
                 If n > 0 Then
                     Select Case type
-                        Case &H26
+                        Case TdsType.IntN
                             Select Case n
                                 Case 1 : v = CLng(d(pos))
                                 Case 2 : v = CLng(BitConverter.ToInt16(d, pos))
                                 Case 4 : v = CLng(BitConverter.ToInt32(d, pos))
                                 Case Else : v = BitConverter.ToInt64(d, pos)
                             End Select
-                        Case &H68 : v = If(d(pos) <> 0, 1L, 0L)
-                        Case &H6D : v = If(n = 4, CDbl(BitConverter.ToSingle(d, pos)), BitConverter.ToDouble(d, pos))
+                        Case TdsType.BitN : v = If(d(pos) <> 0, 1L, 0L)
+                        Case TdsType.FltN : v = If(n = 4, CDbl(BitConverter.ToSingle(d, pos)), BitConverter.ToDouble(d, pos))
                         Case &H6E : v = FixedValue(&H3C, d, pos, n)
-                        Case &H6F : v = FixedValue(&H3D, d, pos, n)
+                        Case TdsType.DateTimeN : v = FixedValue(&H3D, d, pos, n)
                         Case &H24
                             Dim g(15) As Byte
                             Array.Copy(d, pos, g, 0, 16)
@@ -453,12 +453,12 @@ Friend Class TdsSession
                     v = CDbl(If(positive, mag, -mag))
                     pos += n
                 End If
-            Case &HA7, &HAF, &HE7, &HEF, &HA5, &HAD
+            Case &HA7, &HAF, TdsType.NVarChar, &HEF, &HA5, &HAD
                 Dim maxLen = BitConverter.ToUInt16(d, pos) : pos += 2
                 Dim isChar = type <> &HA5 AndAlso type <> &HAD
                 If isChar Then pos += 5
                 Dim data As Byte()
-                If maxLen = &HFFFF Then
+                If maxLen = TdsType.MaxSize Then
                     data = ReadPlp(d, pos)
                 Else
                     Dim n = BitConverter.ToUInt16(d, pos) : pos += 2
@@ -477,7 +477,7 @@ Friend Class TdsSession
                 If n >= 0 Then
                     Dim data(n - 1) As Byte
                     Array.Copy(d, pos, data, 0, n) : pos += n
-                    v = Decode(If(type = &H23, CByte(&HA7), If(type = &H63, CByte(&HE7), CByte(&HA5))), data)
+                    v = Decode(If(type = &H23, CByte(&HA7), If(type = &H63, TdsType.NVarChar, CByte(&HA5))), data)
                 End If
             Case Else
                 Throw New Exception("The stand-in does not take parameters of TDS type 0x" & type.ToString("X2") & ".")
@@ -512,7 +512,7 @@ Friend Class TdsSession
 
     Private Shared Function Decode(type As Byte, data As Byte()) As Object
         Select Case type
-            Case &HE7, &HEF : Return Encoding.Unicode.GetString(data)
+            Case TdsType.NVarChar, &HEF : Return Encoding.Unicode.GetString(data)
             Case &HA7, &HAF : Return Ansi.GetString(data)
             Case Else : Return data
         End Select
