@@ -23,10 +23,10 @@ Public Class SitioFixture
     Private ReadOnly Carpeta As String = Path.Combine(Path.GetTempPath(), "sav72-sitio-" & Guid.NewGuid().ToString("N").Substring(0, 8))
 
     Public Sub New()
-        Dim Valores As String = Path.Combine(Carpeta, "registry", "LocalMachine", "software", "odbc", "odbc.ini", "bdsav7-1")
-        Directory.CreateDirectory(Valores)
+        Dim CarpetaClave As String = Path.Combine(Carpeta, "registry", "LocalMachine", "software", "odbc", "odbc.ini", "bdsav7-1")
+        Directory.CreateDirectory(CarpetaClave)
         Dim PuertoBD As Integer = PuertoLibre()
-        File.WriteAllText(Path.Combine(Valores, "values.xml"),
+        File.WriteAllText(Path.Combine(CarpetaClave, "values.xml"),
             "<values>" & vbLf & "<value name=""Server""" & vbLf & "type=""string"">127.0.0.1," & PuertoBD & "</value>" & vbLf & "</values>")
         Conexion = "Data Source=127.0.0.1," & PuertoBD & ";Initial Catalog=DBSAV71;User ID=sa;Password=sa;Pooling=false"
         Dim Puerto As Integer = PuertoLibre()

@@ -105,13 +105,13 @@ Public Class SitioTests
     <Fact>
     Public Sub NginxSirveLosEstaticosYDirPdfPeroNoElCodigo()
         Dim Nav As Navegador = Sitio.Navegador()
-        Dim Pdf As String = Path.Combine(Rutas.Sitio(), "cgi-bin", "SAV7-2", "DRADAZO", "imgdbCFD", "Prueba" & Guid.NewGuid().ToString("N") & ".xml")
-        File.WriteAllText(Pdf, "<Detalle_Pedido/>")
+        Dim Xml As String = Path.Combine(Rutas.Sitio(), "cgi-bin", "SAV7-2", "DRADAZO", "imgdbCFD", "Prueba" & Guid.NewGuid().ToString("N") & ".xml")
+        File.WriteAllText(Xml, "<Detalle_Pedido/>")
         Try
-            Nav.Abre("/cgi-bin/SAV7-2/DRADAZO/imgdbCFD/" & Path.GetFileName(Pdf))
+            Nav.Abre("/cgi-bin/SAV7-2/DRADAZO/imgdbCFD/" & Path.GetFileName(Xml))
             Assert.Equal("<Detalle_Pedido/>", Nav.Html)
         Finally
-            File.Delete(Pdf)
+            File.Delete(Xml)
         End Try
         For Each Archivo As String In {"/Styles/Intranet.css", "/StylesDemo/Login.css", "/Skins/Images/Operation/Checked.gif"}
             Nav.Abre(Archivo)
