@@ -658,9 +658,9 @@ Partial Public Class AltaPedido
     End Sub
 
     Protected Sub btnDetallePartidas_Click(ByVal sender As Object, ByVal e As System.Web.UI.ImageClickEventArgs) Handles btnDetallePartidas.Click
-        SesionId = CStr(Request.Params("Sid"))
+        SesionId = Request.Params("Sid")
         NumPed = CInt(Request.Params("NumPed"))
-        SeleccTipo = CStr(Request.Params("Tipo"))
+        SeleccTipo = Request.Params("Tipo")
 
         Response.Redirect("DetallePartidas.aspx?Sid=" & SesionId & _
                           "&NumPed=" & CStr(NumPed) & _
@@ -669,11 +669,11 @@ Partial Public Class AltaPedido
     End Sub
 
     Protected Sub cmdBorrar_Click(ByVal sender As Object, ByVal e As System.Web.UI.ImageClickEventArgs) Handles cmdBorrar.Click
-        SesionId = CStr(Request.Params("Sid"))
+        SesionId = Request.Params("Sid")
         Session("SesionId") = SesionId
-        Accion = CStr(Request.Params("Accion"))
+        Accion = Request.Params("Accion")
         Session("Accion") = Accion
-        Session("Tipo") = CStr(Request.Params("Tipo"))
+        Session("Tipo") = Request.Params("Tipo")
         SeleccTipo = CStr(Session("Tipo"))
         BusquedaOn = CStr(Session("BusquedaOn"))
 
@@ -726,11 +726,11 @@ Partial Public Class AltaPedido
 
 
     Protected Sub cmdAutorizar_Click(ByVal sender As Object, ByVal e As System.Web.UI.ImageClickEventArgs) Handles cmdAutorizar.Click
-        SesionId = CStr(Request.Params("Sid"))
+        SesionId = Request.Params("Sid")
         Session("SesionId") = SesionId
-        Accion = CStr(Request.Params("Accion"))
+        Accion = Request.Params("Accion")
         Session("Accion") = Accion
-        Session("Tipo") = CStr(Request.Params("Tipo"))
+        Session("Tipo") = Request.Params("Tipo")
         SeleccTipo = CStr(Session("Tipo"))
 
         BusquedaOn = CStr(Session("BusquedaOn"))
@@ -796,12 +796,11 @@ Partial Public Class AltaPedido
         Dim Data_Table As New DataTable
         Dim pdf As New GeneraPdf
         Dim sourceXsl As String
-        Dim sourceXml As String
-        SesionId = CStr(Request.Params("Sid"))
+        SesionId = Request.Params("Sid")
         Session("SesionId") = SesionId
-        Accion = CStr(Request.Params("Accion"))
+        Accion = Request.Params("Accion")
         Session("Accion") = Accion
-        Session("Tipo") = CStr(Request.Params("Tipo"))
+        Session("Tipo") = Request.Params("Tipo")
         SeleccTipo = CStr(Session("Tipo"))
 
         BusquedaOn = CStr(Session("BusquedaOn"))
@@ -946,10 +945,9 @@ Partial Public Class AltaPedido
                 xmlPedDoc.AppendChild(Nodo)
                 xmlPedDoc.Save(xmlPed)
 
-                sourceXml = System.Web.Configuration.WebConfigurationManager.AppSettings("DirPdf").ToString & "Pedido" & NumPed & ".xml"
                 sourceXsl = System.Web.Configuration.WebConfigurationManager.AppSettings("DirXsl").ToString
 
-                If pdf.generapdf(sourceXml, sourceXsl, sourceXml.Replace(".xml", ".pdf")) Then
+                If pdf.generapdf(xmlPed, sourceXsl, xmlPed.Replace(".xml", ".pdf")) Then
                     Dim pathpdf As String
                     Dim strUrl As String
                     pathpdf = "/cgi-bin/SAV7-2/DRADAZO/imgdbCFD/Pedido" & NumPed.ToString() & ".pdf"

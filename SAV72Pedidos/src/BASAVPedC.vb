@@ -114,18 +114,17 @@ Public Class BASAVPedC
     Public Function EditarRegistro(ByVal Data_Row As DataRow, ByVal NumPed As String) As Boolean
         Dim cn As SqlConnection = Nothing
         Try
-            Dim ConBaseWeb As Globales = objGlobales
             Dim objConexion As New SAV72Conexion
 
             sSQL = "Select * From SAVPedC Where NumPed = @NumPed Order by NumPed"
             cn = New SqlConnection(objConexion.LeeBaseDeDatos("server=SERVER;uid=USER;pwd=PASSWORD;database=BASE71;Connection Reset=FALSE", objGlobales.ObtieneConstantes("Sistem_Base")))
-            Dim dataSqlFactura As New SqlCommandBuilder
+            Dim cbSql As SqlCommandBuilder
             Data_Set = New DataSet
 
             cn.Open()
             Dim da As SqlDataAdapter = New SqlDataAdapter(sSQL, objConexion.LeeBaseDeDatos("server=SERVER;uid=USER;pwd=PASSWORD;database=BASE71;Connection Reset=FALSE", objGlobales.ObtieneConstantes("Sistem_Base")))
             da.SelectCommand.Parameters.AddWithValue("@NumPed", NumPed)
-            dataSqlFactura = New SqlCommandBuilder(da)
+            cbSql = New SqlCommandBuilder(da)
             da.Fill(Data_Set, "SAVPedC")
 
             Data_Set.Tables("SAVPedC").Rows(0).Item("NumPed") = NumPed
@@ -204,7 +203,6 @@ Public Class BASAVPedC
     Public Function InsertarRegistro(ByVal Data_Row As DataRow, ByVal NumPed As String) As Boolean
         Dim ErrInt As String = ""
         Try
-            Dim ConBaseWeb As Globales = objGlobales
             Dim objConexion As New SAV72Conexion
 
             ErrInt = "1"
@@ -307,11 +305,9 @@ Public Class BASAVPedC
     ''' <param name="NumPed">Num de Pedido a borrar</param>
     Public Function BorrarRegistro(ByVal NumPed As String) As Boolean
         Try
-            Dim ConBaseWeb As Globales = objGlobales
             Dim objConexion As New SAV72Conexion
             objConexion.Procc("Delete SAVPedC Where NumPed = '" & NumPed.Replace("'", "''") & "'")
             objConexion.Procc("Delete SAVPedD Where NumPed = '" & NumPed.Replace("'", "''") & "'")
-            ConBaseWeb = Nothing
             Return True
         Catch myerror As Exception
             Throw New Exception("BASAVPedC::BorraRegistro::" & myerror.Message)
@@ -323,7 +319,6 @@ Public Class BASAVPedC
     ''' </summary>
     Public Function ActualizaTotales(ByVal NumPed As String) As Boolean
         Try
-            Dim ConBaseWeb As Globales = objGlobales
             Dim objConexion As New SAV72Conexion
             Dim ds As DataSet
             Dim sSql As String = "Select IsNull(Count(*),0) As Partidas, IsNull(Sum(Cantidad),0) As Articulos, IsNull(Sum(Cantidad * (Precio * (1-PorcDesc/100) * (1-PorcDesc2/100))),0) As TotalSIva, IsNull(Sum(((Cantidad*Precio)-(Cantidad*(Precio)*(PorcDesc/100)))*(IEPSPorc/100)),0) AS TotalIeps, IsNull(Sum((Cantidad * (Precio * (1-PorcDesc/100) * (1-PorcDesc2/100))) * (1+IEPSPorc/100) * (PorcIva / 100)),0) As TotalIva, IsNull(Sum((Cantidad * (Precio * (1-PorcDesc/100) * (1-PorcDesc2/100))) *(1+IEPSPorc/100)*(1+PorcIva/100)),0) As TotalCIva From SAVPedD Where NumPed = '" & NumPed.Replace("'", "''") & "'"
@@ -337,7 +332,6 @@ Public Class BASAVPedC
                 " Where NumPed = '" & NumPed.Replace("'", "''") & "'"
 
             If ds.Tables.Count > 0 Then objConexion.UpdateT(sSql)
-            ConBaseWeb = Nothing
             Return True
         Catch myerror As Exception
             Throw New Exception("BASAVPedC::ActualizaTotales::" & myerror.Message)
@@ -373,7 +367,6 @@ Public Class BASAVPedC
     ''' </summary>
     Public Function AutorizarRegistro(ByVal NumPed As String) As Boolean
         Try
-            Dim ConBaseWeb As Globales = objGlobales
             Dim objConexion As New SAV72Conexion
             objConexion.Procc("Update SAVPedC Set Autorizado = 1, " & _
                               " AutorizadoFecha = Convert(varchar,GetDate(),1)," & _

@@ -20,9 +20,7 @@ Public Class BRSAVUsuario
 
         Try
             Dim dbSAVUsuario As New BASAVUsuario
-            Dim vResultado As BOSAVUsuario = dbSAVUsuario.GetUsuarioByUserId(EntSAVUsuario)
-
-            Return vResultado
+            Return dbSAVUsuario.GetUsuarioByUserId(EntSAVUsuario)
 
         Catch ex As Exception
             Throw ex
@@ -48,9 +46,7 @@ Public Class BRSAVUsuario
     Public Function ExisteVendedor(ByVal Usuario As String) As Boolean
         Try
             Dim dbSIFUsuario As New BASAVUsuario
-            Dim vResultado As Boolean = dbSIFUsuario.ExisteVendedor(Usuario)
-
-            Return vResultado
+            Return dbSIFUsuario.ExisteVendedor(Usuario)
 
         Catch ex As Exception
             Throw ex

@@ -85,7 +85,6 @@ Public Class SAV72Conexion
     ''' <returns>Se regresa un DataSet con los datos obtenidos de la base de datos</returns>
     Public Function GetData(ByVal queryString As String) As DataSet
 
-        Dim strHostName As String = System.Net.Dns.GetHostName()
         Dim Cadena As String = ""
         Cadena = LeeBaseDeDatos("server=SERVER;uid=<usuario>;pwd=<contraseña>;database=BASE71;Connection Reset=FALSE", ObjGlobales.ObtieneConstantes("Sistem_Base"))
 
@@ -121,8 +120,8 @@ Public Class SAV72Conexion
                 str = ""
             End If
             Return str
-        Catch exception1 As Exception
-            Throw New Exception("SAV72Conexion::LeeBaseDeDatos::" & exception1.Message)
+        Catch ex As Exception
+            Throw New Exception("SAV72Conexion::LeeBaseDeDatos::" & ex.Message)
         End Try
     End Function
 

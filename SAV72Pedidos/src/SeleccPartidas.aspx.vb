@@ -59,7 +59,7 @@ Public Class SeleccPartidas
                 lblMenuSuperior.Text = ""
                 Data_Set = ObjSAVPedC.GetSAVPedC(NumPed, "", "", "", "", "", "", "", "", "", "", "", "", "")
                 If Data_Set.Tables.Count > 0 Then
-                    taPedidoDA = New SqlClient.SqlDataAdapter("Select * From SAVPedD Where NumPed = @NumPed", ObjConexion.LeeBaseDeDatos("server=SERVER;uid=USUARIO;pwd=CONTRASENA;database=BASE71;Connection Reset=FALSE", ObjGlobales.ObtieneConstantes("Sistem_Base")))
+                    taPedidoDA = New SqlClient.SqlDataAdapter("Select * From SAVPedD Where NumPed = @NumPed", ObjConexion.LeeBaseDeDatos(Globales.ConnectionString, ObjGlobales.ObtieneConstantes("Sistem_Base")))
                     taPedidoDA.SelectCommand.Parameters.AddWithValue("@NumPed", NumPed.ToString())
                     taPedidoDA.FillSchema(SAVPedidoDS, SchemaType.Source, "PedD")
                     taPedidoDA.Fill(SAVPedidoDS, "PedD")
@@ -135,8 +135,6 @@ Public Class SeleccPartidas
     'Procedimiento     : BindTheData
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Private Sub BindTheData()
-        Dim ArrayFilters As ArrayList
-        ArrayFilters = New ArrayList
         Dim Data_Row As DataRow
         Dim Data_NewRow As DataRow
         Data_Table = New DataTable

@@ -18,10 +18,8 @@ Partial Class WCHeader
 
         lblVersion.Text = ObjGlobales.Version
 
-        Dim strPath As String = ""
         Dim lnk As HtmlLink
         lnk = New HtmlLink()
-        Dim uri As String = System.Web.HttpContext.Current.Request.Url.AbsoluteUri
         lnk.Href = "~/" & ObjGlobales.ObtieneConstantes("StyleMS")
         lnk.Attributes.Add("rel", "stylesheet")
         lnk.Attributes.Add("type", "text/css")
@@ -45,8 +43,6 @@ Partial Class WCHeader
         If Acerca = "1" Then
 
         End If
-
-        Dim QueryE As String = Request.QueryString("es")
 
         If Not IsPostBack Then
 

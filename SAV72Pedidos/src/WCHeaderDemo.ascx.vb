@@ -33,8 +33,6 @@ Partial Class WCHeaderDemo
 
         End If
 
-        Dim QueryE As String = Request.QueryString("es")
-
         If Not IsPostBack Then
 
         End If
