@@ -19,11 +19,8 @@ Public Class BOSAVSesion
     ''' SesionNum and SesionId are separate Long values. Setting one leaves the other unchanged.
     ''' </summary>
     Private m_nSesionId As Long
-    ''' <summary>
-    ''' Inicio and UltimoAcceso are stored as Date values, not text, despite the field prefix.
-    ''' </summary>
-    Private m_strInicio As Date
-    Private m_strUltimoAcceso As Date
+    Private m_dtInicio As Date
+    Private m_dtUltimoAcceso As Date
     Private m_strUserId As String
     Private m_strUsuario As String
     Private m_strTipo As String
@@ -69,18 +66,18 @@ Public Class BOSAVSesion
     End Property
     Public Property Inicio() As Date
         Set(ByVal Value As Date)
-            m_strInicio = Value
+            m_dtInicio = Value
         End Set
         Get
-            Inicio = m_strInicio
+            Inicio = m_dtInicio
         End Get
     End Property
     Public Property UltimoAcceso() As Date
         Set(ByVal Value As Date)
-            m_strUltimoAcceso = Value
+            m_dtUltimoAcceso = Value
         End Set
         Get
-            UltimoAcceso = m_strUltimoAcceso
+            UltimoAcceso = m_dtUltimoAcceso
         End Get
     End Property
     Public Property UserId() As String

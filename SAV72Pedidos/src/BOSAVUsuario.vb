@@ -21,14 +21,14 @@ Public Class BOSAVUsuario
     ''' </summary>
     Private m_nActivado As Long
     Private m_strNivelAcceso As String
-    Private m_strFechaAlta As Date
-    Private m_strUltimoCambio As Date
+    Private m_dtFechaAlta As Date
+    Private m_dtUltimoCambio As Date
     ''' <summary>
     ''' Last access is kept as two separate Date values. UltimoAccesoFecha and UltimoAccesoHora
     ''' are set independently and nothing here combines them.
     ''' </summary>
-    Private m_strUltimoAccesoFecha As Date
-    Private m_strUltimoAccesoHora As Date
+    Private m_dtUltimoAccesoFecha As Date
+    Private m_dtUltimoAccesoHora As Date
     ''' <summary>
     ''' PasswordInterno is kept as given in a plain String. This class does not transform it.
     ''' </summary>
@@ -39,16 +39,16 @@ Public Class BOSAVUsuario
     ''' FechaAlta and FechaAltaHora are also separate Dates, as are UltimoCambio and
     ''' UltimoCambioHora. Keeping each pair consistent is up to the caller.
     ''' </summary>
-    Private m_strFechaAltaHora As Date
-    Private m_strUltimoCambioHora As Date
+    Private m_dtFechaAltaHora As Date
+    Private m_dtUltimoCambioHora As Date
     ''' <summary>
-    ''' Caja and NivelInventario are Integer and Formula is Long despite the field prefix, so a
-    ''' value must fit those types before it is assigned.
+    ''' Caja and NivelInventario are Integer and Formula is Long, so a value must fit those types
+    ''' before it is assigned.
     ''' </summary>
-    Private m_strCaja As Integer
+    Private m_nCaja As Integer
     Private m_strSerieDefault As String
-    Private m_strNivelInventario As Integer
-    Private m_strFormula As Long
+    Private m_nNivelInventario As Integer
+    Private m_nFormula As Long
     Private m_strCia As String
     ''' <summary>
     ''' NivelAcceso2 is stored separately from NivelAcceso. Setting one never changes the other.
@@ -118,34 +118,34 @@ Public Class BOSAVUsuario
     End Property
     Public Property FechaAlta() As Date
         Set(ByVal Value As Date)
-            m_strFechaAlta = Value
+            m_dtFechaAlta = Value
         End Set
         Get
-            FechaAlta = m_strFechaAlta
+            FechaAlta = m_dtFechaAlta
         End Get
     End Property
     Public Property UltimoCambio() As Date
         Set(ByVal Value As Date)
-            m_strUltimoCambio = Value
+            m_dtUltimoCambio = Value
         End Set
         Get
-            UltimoCambio = m_strUltimoCambio
+            UltimoCambio = m_dtUltimoCambio
         End Get
     End Property
     Public Property UltimoAccesoFecha() As Date
         Set(ByVal Value As Date)
-            m_strUltimoAccesoFecha = Value
+            m_dtUltimoAccesoFecha = Value
         End Set
         Get
-            UltimoAccesoFecha = m_strUltimoAccesoFecha
+            UltimoAccesoFecha = m_dtUltimoAccesoFecha
         End Get
     End Property
     Public Property UltimoAccesoHora() As Date
         Set(ByVal Value As Date)
-            m_strUltimoAccesoHora = Value
+            m_dtUltimoAccesoHora = Value
         End Set
         Get
-            UltimoAccesoHora = m_strUltimoAccesoHora
+            UltimoAccesoHora = m_dtUltimoAccesoHora
         End Get
     End Property
     Public Property PasswordInterno() As String
@@ -174,26 +174,26 @@ Public Class BOSAVUsuario
     End Property
     Public Property FechaAltaHora() As Date
         Set(ByVal Value As Date)
-            m_strFechaAltaHora = Value
+            m_dtFechaAltaHora = Value
         End Set
         Get
-            FechaAltaHora = m_strFechaAltaHora
+            FechaAltaHora = m_dtFechaAltaHora
         End Get
     End Property
     Public Property UltimoCambioHora() As Date
         Set(ByVal Value As Date)
-            m_strUltimoCambioHora = Value
+            m_dtUltimoCambioHora = Value
         End Set
         Get
-            UltimoCambioHora = m_strUltimoCambioHora
+            UltimoCambioHora = m_dtUltimoCambioHora
         End Get
     End Property
     Public Property Caja() As Integer
         Set(ByVal Value As Integer)
-            m_strCaja = Value
+            m_nCaja = Value
         End Set
         Get
-            Caja = m_strCaja
+            Caja = m_nCaja
         End Get
     End Property
     Public Property SerieDefault() As String
@@ -206,18 +206,18 @@ Public Class BOSAVUsuario
     End Property
     Public Property NivelInventario() As Integer
         Set(ByVal Value As Integer)
-            m_strNivelInventario = Value
+            m_nNivelInventario = Value
         End Set
         Get
-            NivelInventario = m_strNivelInventario
+            NivelInventario = m_nNivelInventario
         End Get
     End Property
     Public Property Formula() As Long
         Set(ByVal Value As Long)
-            m_strFormula = Value
+            m_nFormula = Value
         End Set
         Get
-            Formula = m_strFormula
+            Formula = m_nFormula
         End Get
     End Property
     Public Property Cia() As String

@@ -350,17 +350,17 @@ Partial Public Class DetalleFactura
     End Sub
 
     Protected Sub gvAppD_RowDataBound(ByVal sender As Object, ByVal e As System.Web.UI.WebControls.GridViewRowEventArgs) Handles gvAppD.RowDataBound
-        Dim Precio1, Subtotal As Double
+        Dim Precio, Subtotal As Double
         Dim Iva, Total As Double
         Dim NombreArticulo, nombreArticuloCorto As String
 
         If e.Row.RowType = DataControlRowType.DataRow Then
             ' Precio con Descuentos por renglon
-            Precio1 = Convert.ToDouble(DataBinder.Eval(e.Row.DataItem, "Precio")) * (1 - Convert.ToDouble(DataBinder.Eval(e.Row.DataItem, "PorcDesc")) / 100) * (1 - Convert.ToDouble(DataBinder.Eval(e.Row.DataItem, "PorcDesc2")) / 100)
-            e.Row.Cells(5).Text = Precio1.ToString("c")
+            Precio = Convert.ToDouble(DataBinder.Eval(e.Row.DataItem, "Precio")) * (1 - Convert.ToDouble(DataBinder.Eval(e.Row.DataItem, "PorcDesc")) / 100) * (1 - Convert.ToDouble(DataBinder.Eval(e.Row.DataItem, "PorcDesc2")) / 100)
+            e.Row.Cells(5).Text = Precio.ToString("c")
 
             ' Subtotal
-            Subtotal = (Convert.ToDouble(DataBinder.Eval(e.Row.DataItem, "Cantidad")) * Precio1)
+            Subtotal = (Convert.ToDouble(DataBinder.Eval(e.Row.DataItem, "Cantidad")) * Precio)
             e.Row.Cells(6).Text = Subtotal.ToString("c")
 
             ' Total (+IVA)
