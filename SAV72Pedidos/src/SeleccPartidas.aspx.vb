@@ -1,7 +1,6 @@
 Imports System
 Imports System.ComponentModel
 Imports System.Data
-Imports System.Collections
 Imports System.Web
 Imports System.Web.UI
 Imports System.Web.UI.WebControls
